@@ -1,0 +1,6 @@
+''' <summary>
+''' Describes the CoffeeWare donation and lets the user choose an amount.
+''' </summary>
+Public Class frm_CoffeeWare
+
+End Class
