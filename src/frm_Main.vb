@@ -75,4 +75,15 @@ Public Class frm_Main
 
     End Sub
 
+    ''' <summary>
+    ''' Opens the search window beside this one; its FormClosing enables btn_Search again.
+    ''' </summary>
+    Private Sub btn_Search_Click(sender As Object, e As EventArgs) Handles btn_Search.Click
+        ' A closed search window comes back with its designer texts, so the captions are set again.
+        cls_Language.prc_Set_Language()
+        frm_Search.Location = New Point(Me.Right, Me.Top)
+        frm_Search.Show()
+        btn_Search.Enabled = False
+    End Sub
+
 End Class
