@@ -86,4 +86,8 @@ Public Class frm_Main
         btn_Search.Enabled = False
     End Sub
 
+    Private Sub btn_Export_Click(sender As Object, e As EventArgs) Handles btn_Export.Click
+        frm_Export.ShowDialog(Me)
+    End Sub
+
 End Class

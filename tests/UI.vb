@@ -73,7 +73,10 @@ Friend Module UI
         Return Format(installed, "yyyy-MM-dd HH:mm:ss") & vbTab & title & vbTab & "Fixes." & vbTab & "1" & vbTab & "2" & vbTab & url & vbLf
     End Function
 
-    ''' <summary>Runs the action, answering each message box that it shows; returns their texts.</summary>
+    ''' <summary>
+    ''' Runs the action, answering each message box that it shows and taking OK in any other dialog
+    ''' of Windows Forms' own (a folder browser); returns the message boxes' texts.
+    ''' </summary>
     Public Function Answering(answer As DialogResult, action As Action) As List(Of String)
         Dim Texts As New List(Of String)
         Run(Sub()
@@ -81,9 +84,12 @@ Friend Module UI
                 AddHandler Watch.Tick,
                     Sub()
                         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
-                            If F.GetType.Name = "MessageBoxForm" AndAlso F.Visible Then
+                            If Not F.Visible OrElse F.GetType.Assembly IsNot GetType(Form).Assembly Then Continue For
+                            If F.GetType.Name = "MessageBoxForm" Then
                                 Texts.Add(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F))
                                 F.DialogResult = answer
+                            Else
+                                F.DialogResult = DialogResult.OK
                             End If
                         Next
                     End Sub
