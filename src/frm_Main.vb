@@ -90,4 +90,12 @@ Public Class frm_Main
         frm_Export.ShowDialog(Me)
     End Sub
 
+    ''' <summary>
+    ''' The OS information is read before the window is shown, so that Load's picture follows the build.
+    ''' </summary>
+    Private Sub btn_OS_Info_Click(sender As Object, e As EventArgs) Handles btn_OS_Info.Click
+        frm_OS_Info.prc_Get_OS_Info()
+        frm_OS_Info.ShowDialog(Me)
+    End Sub
+
 End Class

@@ -283,7 +283,7 @@ Partial Class frm_OS_Info
         Me.MinimizeBox = False
         Me.MinimumSize = New System.Drawing.Size(890, 629)
         Me.Name = "frm_OS_Info"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "OS Info"
         CType(Me.pct_WinLogo, System.ComponentModel.ISupportInitialize).EndInit()
         Me.grp_wuaueng_dll.ResumeLayout(False)

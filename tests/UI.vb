@@ -74,8 +74,8 @@ Friend Module UI
     End Function
 
     ''' <summary>
-    ''' Runs the action, answering each message box that it shows and taking OK in any other dialog
-    ''' of Windows Forms' own (a folder browser); returns the message boxes' texts.
+    ''' Runs the action, answering each message box that it shows and taking OK in any other modal
+    ''' dialog (a folder browser, or the program's own); returns the message boxes' texts.
     ''' </summary>
     Public Function Answering(answer As DialogResult, action As Action) As List(Of String)
         Dim Texts As New List(Of String)
@@ -84,7 +84,7 @@ Friend Module UI
                 AddHandler Watch.Tick,
                     Sub()
                         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
-                            If Not F.Visible OrElse F.GetType.Assembly IsNot GetType(Form).Assembly Then Continue For
+                            If Not F.Visible OrElse Not F.Modal Then Continue For
                             If F.GetType.Name = "MessageBoxForm" Then
                                 Texts.Add(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F))
                                 F.DialogResult = answer
