@@ -98,4 +98,66 @@ Public Class frm_Main
         frm_OS_Info.ShowDialog(Me)
     End Sub
 
+#Region "Microsoft's pages and the context menu"
+
+    ' Pages and the Control Panel are opened through explorer.exe, with the address as its argument.
+    Private Const UpdateCatalog As String = "https://www.catalog.update.microsoft.com/"
+
+    Private Sub btn_MS_UpdateCatalog_Click(sender As Object, e As EventArgs) Handles btn_MS_UpdateCatalog.Click
+        Process.Start("explorer.exe", UpdateCatalog & "Home.aspx")
+    End Sub
+
+    ''' <summary>
+    ''' Opens the installed updates in the Control Panel, where an update can be uninstalled.
+    ''' </summary>
+    Private Sub btn_Uninstall_Update_Click(sender As Object, e As EventArgs) Handles btn_Uninstall_Update.Click
+        Process.Start("explorer.exe", "shell:AppUpdatesFolder")
+    End Sub
+
+    ''' <summary>
+    ''' A right click makes the cell under the pointer current, so that the context menu acts on it.
+    ''' </summary>
+    Private Sub dgv_WSH_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgv_WSH.CellMouseDown
+        If e.Button = MouseButtons.Right AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
+            dgv_WSH.CurrentCell = dgv_WSH(e.ColumnIndex, e.RowIndex)
+        End If
+    End Sub
+
+    Private Sub ContextMenuStrip1_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Opening
+        ' The items act on the current cell; an empty grid has none.
+        e.Cancel = dgv_WSH.CurrentCell Is Nothing
+    End Sub
+
+    Private Sub ContextMenuItem_View_SupportInfo_Click(sender As Object, e As EventArgs) Handles ContextMenuItem_View_SupportInfo.Click
+        Process.Start("explorer.exe", dgv_WSH(6, dgv_WSH.CurrentCell.RowIndex).Value)
+    End Sub
+
+    Private Sub ContextMenuItem_Copy_Click(sender As Object, e As EventArgs) Handles ContextMenuItem_Copy.Click
+        ' The clipboard takes no empty text, so an empty cell empties it.
+        If dgv_WSH.CurrentCell.FormattedValue = "" Then
+            Clipboard.Clear()
+        Else
+            Clipboard.SetText(dgv_WSH.CurrentCell.FormattedValue)
+        End If
+    End Sub
+
+    Private Sub ContextMenuItem_MsUpdateCatalog_Click(sender As Object, e As EventArgs) Handles ContextMenuItem_MsUpdateCatalog.Click
+        Process.Start("explorer.exe", UpdateCatalog & "Search.aspx?q=" & dgv_WSH(1, dgv_WSH.CurrentCell.RowIndex).Value)
+    End Sub
+
+    Private Sub ContextMenuItem_KB_Hidden_Click(sender As Object, e As EventArgs) Handles ContextMenuItem_KB_Hidden.Click
+        Dim Row As Integer = dgv_WSH.CurrentCell.RowIndex
+        ' The current cell's row cannot be hidden.
+        dgv_WSH.CurrentCell = Nothing
+        dgv_WSH.Rows(Row).Visible = False
+    End Sub
+
+    Private Sub ContextMenuItem_KB_Show_Click(sender As Object, e As EventArgs) Handles ContextMenuItem_KB_Show.Click
+        For Each Row As DataGridViewRow In dgv_WSH.Rows
+            Row.Visible = True
+        Next
+    End Sub
+
+#End Region
+
 End Class
