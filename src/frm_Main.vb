@@ -90,6 +90,10 @@ Public Class frm_Main
         frm_Export.ShowDialog(Me)
     End Sub
 
+    Private Sub btn_SendMail_Click(sender As Object, e As EventArgs) Handles btn_SendMail.Click
+        frm_SendMail.ShowDialog(Me)
+    End Sub
+
     ''' <summary>
     ''' The OS information is read before the window is shown, so that Load's picture follows the build.
     ''' </summary>
