@@ -31,6 +31,8 @@ Partial Class frm_Main
         Me.btn_SendMail = New System.Windows.Forms.Button()
         Me.btn_MS_UpdateCatalog = New System.Windows.Forms.Button()
         Me.btn_Uninstall_Update = New System.Windows.Forms.Button()
+        Me.pct_Coffee = New System.Windows.Forms.PictureBox()
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.dgv_WSH = New System.Windows.Forms.DataGridView()
         Me.col_InstalledOn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.col_KBID = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -49,6 +51,7 @@ Partial Class frm_Main
         Me.ContextMenuItem_KB_Show = New System.Windows.Forms.ToolStripMenuItem()
         Me.lbl_Msg_Bottom = New System.Windows.Forms.Label()
         Me.pnl_Top.SuspendLayout()
+        CType(Me.pct_Coffee, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dgv_WSH, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ContextMenuStrip1.SuspendLayout()
         Me.SuspendLayout()
@@ -62,6 +65,7 @@ Partial Class frm_Main
         Me.pnl_Top.Controls.Add(Me.btn_SendMail)
         Me.pnl_Top.Controls.Add(Me.btn_MS_UpdateCatalog)
         Me.pnl_Top.Controls.Add(Me.btn_Uninstall_Update)
+        Me.pnl_Top.Controls.Add(Me.pct_Coffee)
         Me.pnl_Top.Dock = System.Windows.Forms.DockStyle.Top
         Me.pnl_Top.Location = New System.Drawing.Point(0, 0)
         Me.pnl_Top.Name = "pnl_Top"
@@ -133,6 +137,17 @@ Partial Class frm_Main
         Me.btn_Uninstall_Update.TabIndex = 7
         Me.btn_Uninstall_Update.Text = "更新プログラムのアンインストール"
         Me.btn_Uninstall_Update.UseVisualStyleBackColor = True
+        '
+        'pct_Coffee
+        '
+        Me.pct_Coffee.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.pct_Coffee.Image = Global.WULF_Express_3.My.Resources.Resources.pct_Coffee
+        Me.pct_Coffee.Location = New System.Drawing.Point(660, 52)
+        Me.pct_Coffee.Name = "pct_Coffee"
+        Me.pct_Coffee.Size = New System.Drawing.Size(40, 40)
+        Me.pct_Coffee.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.pct_Coffee.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.pct_Coffee, "CoffeeWare")
         '
         'dgv_WSH
         '
@@ -208,6 +223,7 @@ Partial Class frm_Main
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "WULF Express"
         Me.pnl_Top.ResumeLayout(False)
+        CType(Me.pct_Coffee, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dgv_WSH, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ContextMenuStrip1.ResumeLayout(False)
         Me.ResumeLayout(False)
@@ -222,6 +238,8 @@ Partial Class frm_Main
     Friend WithEvents btn_SendMail As Button
     Friend WithEvents btn_MS_UpdateCatalog As Button
     Friend WithEvents btn_Uninstall_Update As Button
+    Friend WithEvents pct_Coffee As PictureBox
+    Friend WithEvents ToolTip1 As ToolTip
     Friend WithEvents dgv_WSH As DataGridView
     Friend WithEvents col_InstalledOn As DataGridViewTextBoxColumn
     Friend WithEvents col_KBID As DataGridViewTextBoxColumn

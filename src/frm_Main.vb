@@ -94,6 +94,10 @@ Public Class frm_Main
         frm_SendMail.ShowDialog(Me)
     End Sub
 
+    Private Sub pct_Coffee_Click(sender As Object, e As EventArgs) Handles pct_Coffee.Click
+        frm_CoffeeWare.ShowDialog(Me)
+    End Sub
+
     ''' <summary>
     ''' The OS information is read before the window is shown, so that Load's picture follows the build.
     ''' </summary>
