@@ -70,8 +70,11 @@ Public Class SearchTests
     <Fact>
     Public Sub An_empty_KB_ID_list_is_refused()
         GetThreeMonths("en-US")
+        WULF_Express_3.My.MySettings.Default.frm_Search_AutoShow = True
         Run(Sub()
-                Forms.frm_Main.btn_Search.PerformClick()
+                ' With "show this automatically" set, Get History opens the search window.
+                Forms.frm_Main.btn_Get_History.PerformClick()
+                Assert.True(Forms.frm_Search.Visible)
                 Forms.frm_Search.btn_InsertRow.PerformClick()
             End Sub)
         Assert.Equal({"All rows will be deleted." & Chr(13) & "Do you continue?"}, Answering(DialogResult.Yes, Sub() Forms.frm_Search.btn_DeleteRows.PerformClick()))

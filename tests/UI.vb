@@ -11,6 +11,7 @@ Friend Module UI
 
     Private Host As Control
 
+    ''' <summary>The program's default form instances: they belong to the thread that asks, so use them inside Run.</summary>
     Friend ReadOnly Property Forms As WULF_Express_3.My.MyProject.MyForms
         Get
             Return WULF_Express_3.My.MyProject.Forms
@@ -22,8 +23,7 @@ Friend Module UI
             Dim Ready As New ManualResetEvent(False)
             Dim T As New Thread(Sub()
                                     Host = New Control()
-                                    Host.CreateControl()
-                                    Dim unused = Host.Handle
+                                    Host.Handle.ToString()
                                     Ready.Set()
                                     Application.Run()
                                 End Sub)
