@@ -1,6 +1,6 @@
 Public Class GetHistoryTests
 
-    Friend Const History As String =
+    Private Const History As String =
         "2026-12-09 03:12:45" & vbTab & "2026-12 Cumulative Update for Windows 11 (KB5071542)" & vbTab & "Fixes." & vbTab & "1" & vbTab & "2" & vbTab & "https://support.microsoft.com/help/5071542" & vbLf &
         "2025-01-15 23:40:00" & vbTab & "Intel - System - 10.1.19.4" & vbTab & "Driver." & vbTab & "1" & vbTab & "4" & vbTab & "http://support.microsoft.com/select/?target=hub" & vbLf
 
