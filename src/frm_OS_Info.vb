@@ -58,11 +58,10 @@ Public Class frm_OS_Info
             ' [Windows 8.1 Enterprise]　→　[Windows 8.1 Enterprise （32-bit）] のようにする
 
             osCaption = CType(oMO.Item("Caption"), String)
-            ' IntPtr.Size is the pointer size of this process, so a 32-bit process on 64-bit
-            ' Windows is shown as 32-bit.
-            If IntPtr.Size = 4 Then
+            ' The bitness of Windows itself, also when this process runs as 32-bit on 64-bit Windows.
+            If Not Environment.Is64BitOperatingSystem Then
                 osCaption += "　（32-bit）"
-            ElseIf IntPtr.Size = 8 Then
+            Else
                 osCaption += "　（64-bit）"
             End If
 
@@ -137,6 +136,7 @@ Public Class frm_OS_Info
 
         oMOC.Dispose()
         oMC.Dispose()
+        RegKey.Close()
 
         '==========
         ' 取得した情報をラベルに表示する
@@ -146,8 +146,9 @@ Public Class frm_OS_Info
         lbl_osCaption.Text = osCaption
 
         ' [バージョン]
+        lbl_osVersion.Text = osVersion
         ' [新しいバージョン]
-        lbl_osVersion.Text = osDisplayVersion
+        If osDisplayVersion <> "" Then lbl_osVersion.Text += "  " & osDisplayVersion
 
         ' [ビルド]
         lbl_osBuild.Text = osBuild.ToString
@@ -183,11 +184,10 @@ Public Class frm_OS_Info
             lbl_WUA_FileVersion.Text = fvi.FileVersion
 
             Dim i As Integer = lbl_WUA_FileVersion.Text.IndexOf("(")
-            ' A version such as "10.0.1 (text)" is cut before the space that precedes "(". In that
-            ' case the date uses the default DateTime text instead of the fixed format below.
+            ' A version such as "10.0.1 (text)" is cut before the space that precedes "(".
             If i > 1 Then
                 lbl_WUA_FileVersion.Text = lbl_WUA_FileVersion.Text.Substring(0, i - 1)
-                lbl_WUA_Date.Text = CStr(System.IO.File.GetLastWriteTime(targetPath))
+                lbl_WUA_Date.Text = Format(System.IO.File.GetLastWriteTime(targetPath), "yyyy/MM/dd HH:mm")
             Else
                 lbl_WUA_Date.Text = Format(System.IO.File.GetLastWriteTime(targetPath), "yyyy/MM/dd HH:mm")
             End If

@@ -95,9 +95,9 @@ Public Class frm_Search
         Next
 
         If cls_Language.Disp_Language = "JA" Then
-            frm_Main.lbl_Msg_Bottom.Text = Format(frm_Main.dgv_WSH.Rows.Count, "#0") & " 件"
+            frm_Main.lbl_Msg_Bottom.Text = Format(frm_Main.dgv_WSH.Rows.Count, "#,0") & cls_Language.Msg_Found_JA
         Else
-            frm_Main.lbl_Msg_Bottom.Text = Format(frm_Main.dgv_WSH.Rows.Count, "#0") & " rec."
+            frm_Main.lbl_Msg_Bottom.Text = Format(frm_Main.dgv_WSH.Rows.Count, "#,0") & cls_Language.Msg_Found_EN
         End If
         '========================================================================
         ' Enable btn_Search - frm_Main

@@ -24,9 +24,9 @@ Public Class OSInfoTests
         ShowOSInfo("10.0.22631", "")
         Run(Sub()
                 With Forms.frm_OS_Info
-                    Assert.Equal("Microsoft Windows Test Edition" & If(IntPtr.Size = 8, "　（64-bit）", "　（32-bit）"), .lbl_osCaption.Text)
+                    Assert.Equal("Microsoft Windows Test Edition" & If(Environment.Is64BitOperatingSystem, "　（64-bit）", "　（32-bit）"), .lbl_osCaption.Text)
                     Assert.Equal("Windows Test Edition", .MyWindows)
-                    Assert.Equal("23H2", .lbl_osVersion.Text)
+                    Assert.Equal("10.0  23H2", .lbl_osVersion.Text)
                     Assert.Equal("Windows 10 Pro", .osProductName)
                     Assert.Equal("22631", .lbl_osBuild.Text)
                     Assert.Equal("-", .lbl_osServicePack.Text)

@@ -30,7 +30,7 @@ Public Class SearchTests
                     .Close()
                 End With
                 Assert.Equal(3, VisibleRows())
-                Assert.Equal("3 rec.", Forms.frm_Main.lbl_Msg_Bottom.Text)
+                Assert.Equal("3 records found.", Forms.frm_Main.lbl_Msg_Bottom.Text)
                 Assert.True(Forms.frm_Main.btn_Search.Enabled)
             End Sub)
     End Sub
