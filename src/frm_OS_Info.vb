@@ -187,10 +187,8 @@ Public Class frm_OS_Info
             ' A version such as "10.0.1 (text)" is cut before the space that precedes "(".
             If i > 1 Then
                 lbl_WUA_FileVersion.Text = lbl_WUA_FileVersion.Text.Substring(0, i - 1)
-                lbl_WUA_Date.Text = Format(System.IO.File.GetLastWriteTime(targetPath), "yyyy/MM/dd HH:mm")
-            Else
-                lbl_WUA_Date.Text = Format(System.IO.File.GetLastWriteTime(targetPath), "yyyy/MM/dd HH:mm")
             End If
+            lbl_WUA_Date.Text = Format(System.IO.File.GetLastWriteTime(targetPath), "yyyy/MM/dd HH:mm")
 
         End If
 
