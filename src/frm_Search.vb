@@ -209,7 +209,7 @@ Public Class frm_Search
 
     End Sub
 
-    Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles dgv_KBID.EditingControlShowing
+    Private Sub dgv_KBID_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles dgv_KBID.EditingControlShowing
 
         '========================================================================
         ' Prepare Enterble Number-ONLY
