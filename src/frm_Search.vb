@@ -28,15 +28,15 @@ Public Class frm_Search
         Dim myTime As DateTime = DateTime.Now
         ' This adds 37 entries: index 0 is the current month and index 36 is 36 months back,
         ' newest first.
-        For TypeMcnt = 0 To 36 Step 1
+        For MonthsBack = 0 To 36 Step 1
             If cls_Language.Disp_Language = "JA" Then
                 ' The JA format adds 年 and 月. btn_Search_InstalledOn_Click strips them again, so
                 ' both formats must stay year first, then a two-digit month.
-                cmb_YYMM_From.Items.Add(Format(myTime.AddMonths(-TypeMcnt), "yyyy年MM月"))
-                cmb_YYMM_To.Items.Add(Format(myTime.AddMonths(-TypeMcnt), "yyyy年MM月"))
+                cmb_YYMM_From.Items.Add(Format(myTime.AddMonths(-MonthsBack), "yyyy年MM月"))
+                cmb_YYMM_To.Items.Add(Format(myTime.AddMonths(-MonthsBack), "yyyy年MM月"))
             Else
-                cmb_YYMM_From.Items.Add(Format(myTime.AddMonths(-TypeMcnt), "yyyy/MM"))
-                cmb_YYMM_To.Items.Add(Format(myTime.AddMonths(-TypeMcnt), "yyyy/MM"))
+                cmb_YYMM_From.Items.Add(Format(myTime.AddMonths(-MonthsBack), "yyyy/MM"))
+                cmb_YYMM_To.Items.Add(Format(myTime.AddMonths(-MonthsBack), "yyyy/MM"))
             End If
         Next
 
