@@ -105,10 +105,10 @@ Public Class frm_OS_Info
 
             ' [ビルド]
             ' [6.1.7601]　→　[7601]
-            Dim pos2 As Integer = oMO.Item("Version").ToString.Length
+            Dim verLength As Integer = oMO.Item("Version").ToString.Length
             ' The build is everything after the last dot: "6.1.7601" gives pointPos 3 and length
             ' 8, so Substring(4, 4) returns "7601".
-            osBuild = CInt(oMO.Item("Version").ToString.Substring(pointPos + 1, pos2 - pointPos - 1))
+            osBuild = CInt(oMO.Item("Version").ToString.Substring(pointPos + 1, verLength - pointPos - 1))
 
             ' [サービスパック]
             ' [""] または [DBNull]　→　["-"]
