@@ -37,30 +37,26 @@ Public Class frm_Main
 
         cls_DGV.prc_Clear_WSH()
 
-        Dim HistoryCount As Integer
         Try
             Dim objSession As Object = CreateObject("Microsoft.Update.Session")
             Dim objSearcher As Object = objSession.CreateUpdateSearcher()
-            HistoryCount = objSearcher.GetTotalHistoryCount()
-            If HistoryCount > 0 Then
-                For Each objEntry As Object In objSearcher.QueryHistory(0, HistoryCount)
-                    ' The agent gives the date in UTC; the KB ID is taken out of the title.
-                    dgv_WSH.Rows.Add(Format(CDate(objEntry.Date).ToLocalTime, "yyyy/MM/dd HH:mm"),
-                                     System.Text.RegularExpressions.Regex.Match(objEntry.Title, "KB\d+").Value,
-                                     objEntry.Title, objEntry.Description, objEntry.Operation,
-                                     objEntry.ResultCode, objEntry.SupportUrl, False)
-                Next
+            Dim HistoryCount As Integer = objSearcher.GetTotalHistoryCount()
+            If HistoryCount = 0 Then
+                lbl_Msg_Bottom.Text = If(cls_Language.Disp_Language = "JA", cls_Language.Msg_NoHistry_JA, cls_Language.Msg_NoHistry_EN)
+                Exit Sub
             End If
+            For Each objEntry As Object In objSearcher.QueryHistory(0, HistoryCount)
+                ' The agent gives the date in UTC; the KB ID is taken out of the title.
+                dgv_WSH.Rows.Add(Format(CDate(objEntry.Date).ToLocalTime, "yyyy/MM/dd HH:mm"),
+                                 System.Text.RegularExpressions.Regex.Match(objEntry.Title, "KB\d+").Value,
+                                 objEntry.Title, objEntry.Description, objEntry.Operation,
+                                 objEntry.ResultCode, objEntry.SupportUrl, False)
+            Next
         Catch ex As Exception
             Debug.WriteLine("Windows Update Agent: " & ex.Message)
             lbl_Msg_Bottom.Text = If(cls_Language.Disp_Language = "JA", cls_Language.Msg_NotFound_JA, cls_Language.Msg_NotFound_EN)
             Exit Sub
         End Try
-
-        If HistoryCount = 0 Then
-            lbl_Msg_Bottom.Text = If(cls_Language.Disp_Language = "JA", cls_Language.Msg_NoHistry_JA, cls_Language.Msg_NoHistry_EN)
-            Exit Sub
-        End If
 
         cls_DGV.prc_RowNumber_WSH()
         If cls_Language.Disp_Language = "JA" Then
